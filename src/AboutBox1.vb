@@ -1,0 +1,27 @@
+Partial Public NotInheritable Class AboutBox1
+
+    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Set the title of the form.
+        Dim ApplicationTitle As String
+        ' An empty title falls back to the assembly name.
+        If My.Application.Info.Title <> "" Then
+            ApplicationTitle = My.Application.Info.Title
+        Else
+            ApplicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
+        End If
+        Me.Text = String.Format("About {0}", ApplicationTitle)
+        ' Initialize all of the text displayed on the About Box.
+        LabelProductName.Text = My.Application.Info.ProductName
+        ' Shows the assembly version as Major.Minor.Build.Revision.
+        LabelVersion.Text = String.Format("Version {0}", My.Application.Info.Version.ToString)
+        LabelCopyright.Text = My.Application.Info.Copyright
+        LabelCompanyName.Text = My.Application.Info.CompanyName
+        TextBoxDescription.Text = My.Application.Info.Description
+    End Sub
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        ' The designer also makes this the CancelButton, so Esc closes the box as well.
+        Me.Close()
+    End Sub
+
+End Class

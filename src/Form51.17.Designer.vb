@@ -1,0 +1,56 @@
+Partial Class Form51
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DLY0DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents DLY4DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents DLY3DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents DLY2DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents DLY1DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents F0DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents F4DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents F3DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents F2DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents F1DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SyncOut4GroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents DlyTargUnit4Box As System.Windows.Forms.ComboBox
+    Friend WithEvents DlyTarg4DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Sync4DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox33 As System.Windows.Forms.GroupBox
+    Friend WithEvents DlyTargUnit3Box As System.Windows.Forms.ComboBox
+    Friend WithEvents DlyTarg3DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Sync3DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox32 As System.Windows.Forms.GroupBox
+    Friend WithEvents DlyTargUnit2Box As System.Windows.Forms.ComboBox
+    Friend WithEvents DlyTarg2DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Sync2DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox31 As System.Windows.Forms.GroupBox
+    Friend WithEvents DlyTargUnit1Box As System.Windows.Forms.ComboBox
+    Friend WithEvents DlyTarg1DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Sync1DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox30 As System.Windows.Forms.GroupBox
+    Friend WithEvents DlyTargUnit0Box As System.Windows.Forms.ComboBox
+    Friend WithEvents DlyTarg0DsgnBox As System.Windows.Forms.TextBox
+    Friend WithEvents Sync0DsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents DelMdDsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SyncMDDsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SRDsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents SNDsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents RAODsgnBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents SYNCEN0DsgnBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SYNCEN4DsgnBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SYNCEN3DsgnBox As System.Windows.Forms.CheckBox
+End Class
