@@ -66,7 +66,7 @@ Partial Public Class Form51
     End Sub
 
     '****************************************************************************
-    Private Sub RefreshStatButton_Click(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal readPart As Boolean = True)
+    Private Sub RefreshStatButton_Click(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal readPart As Boolean = True) Handles RefreshStatButton.Click
 
 
         ' SuspendEvents stops the box updates below from firing their change handlers. It is
@@ -172,7 +172,7 @@ Partial Public Class Form51
             If Not .EnComm Then
                 settings.partIndex = 0
                 .EEpartIndex = CByte(settings.partIndex)
-                .PART = PARTNUMS(settings.partIndex)
+                .PART = dC.PARTNUMS(settings.partIndex)
                 updatePartChange()
             End If
 
@@ -188,7 +188,7 @@ Partial Public Class Form51
 
                 settings.partIndex = 1
                 .EEpartIndex = CByte(settings.partIndex)
-                .PART = PARTNUMS(settings.partIndex)
+                .PART = dC.PARTNUMS(settings.partIndex)
                 updatePartChange()
             End If
 
@@ -224,7 +224,7 @@ Partial Public Class Form51
 
     '**************************************************************************
 
-    Sub OpenFileDialog1_FileOk(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.ComponentModel.CancelEventArgs = Nothing, Optional ByVal fileNameStr As String = "")
+    Sub OpenFileDialog1_FileOk(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.ComponentModel.CancelEventArgs = Nothing, Optional ByVal fileNameStr As String = "") Handles OpenFileDialog1.FileOk
 
         ' A non-empty fileNameStr loads that file without showing the dialog.
         If fileNameStr <> "" Then OpenFileDialog1.FileName = fileNameStr
@@ -545,7 +545,7 @@ Partial Public Class Form51
     End Sub
     '*****************************************************************************************************
 
-    Private Sub oscChart_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub oscChart_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles oscChart.MouseDoubleClick
 
 
         'unzoom the scale

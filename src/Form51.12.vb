@@ -84,7 +84,7 @@ Partial Public Class Form51
                         ' In ps the target is clamped to 0..255 and then truncated to whole units.
                         ' For example, 300 gives 255 and 12.9 gives 12.
                         targ = Int(limit(targ, Val(CByte(0)), Val(CByte(255))))
-                        .Text = Me.stringRound(targ)
+                        .Text = Me.stringRound(targ, 0)
 
                     ' Degrees have no range limit here. The full parsed value is stored while the
                     ' box shows it through stringRound to two places.
@@ -174,7 +174,7 @@ Partial Public Class Form51
             ' suspended.
             If val <> Me.settings.R Then
                 Me.settings.R = val
-                If Not SuspendEvents Then updateBWSuggestionDsgnBoxes()
+                If Not SuspendEvents Then updateBWSuggestionDsgnBoxes(False)
             End If
         End If
         ' The clamped value is written back, so the box always shows what is stored.
@@ -224,10 +224,10 @@ Partial Public Class Form51
         End If
     End Sub
     ''' <summary>
-    ''' This has no Handles clause. Callers pass either a ComboBox, whose second name character
+    ''' Callers pass either a ComboBox, whose second name character
     ''' gives the index, or Nothing with sendIndex.
     ''' </summary>
-    Private Sub MDsgnBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal sendIndex As Short = 0)
+    Private Sub MDsgnBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal sendIndex As Short = 0) Handles M0DsgnBox.SelectedIndexChanged, M1DsgnBox.SelectedIndexChanged, M2DsgnBox.SelectedIndexChanged, M3DsgnBox.SelectedIndexChanged, M4DsgnBox.SelectedIndexChanged
         If SuspendEvents Then Exit Sub
         Dim index As Short
         If sender IsNot Nothing Then

@@ -614,7 +614,7 @@ Partial Public Class Form51
         SuspendEvents = False
     End Sub
 
-    Private Function SuggestButton_Click(Optional sender As Object = Nothing, Optional e As EventArgs = Nothing, Optional doBW As Boolean = True) As Boolean
+    Private Function SuggestButton_Click(Optional sender As Object = Nothing, Optional e As EventArgs = Nothing, Optional doBW As Boolean = True) As Boolean Handles SuggestButton.Click
         Dim IntFracREplies As New List(Of Byte)
         Dim maxFilt As Short = CShort(Val(My.Resources.MaxFilt))
         ' Static keeps this array across calls; it is sized from MaxFilt on the first call only.

@@ -551,7 +551,7 @@ Partial Public Class Form51
 
             ' Convert delay settings to hi-speed clocks.
             Dim H_D_clk As Double = CDbl(1000 / .CalcFpdivMHz)
-            Dim ODivRatio As Int16 = CShort(.getODivRatio(0))
+            Dim ODivRatio As Int16 = CShort(.Mcount(0))
 
             For iOut = 0 To 4
                 If CDbl(.FoutMHz(iOut)) = 0 Or .Sync(iOut) = 0 Or (.RAO = 1 And iOut = 0) Then
@@ -570,7 +570,7 @@ Partial Public Class Form51
                     End Select
 
                     ' Correct for delay of the Follower-Driver mode (7 clocks per divide).
-                    Dim divider As Int16 = CShort(.getODivRatio(iOut))
+                    Dim divider As Int16 = CShort(.Mcount(iOut))
 
                     Select Case .FlDrv(iOut)
                         Case 0
@@ -606,12 +606,12 @@ Partial Public Class Form51
                         If .FlDrv(iOut) Then
                             ' Follower-Driver outputs in controller mode need an output divide of
                             ' 32 or less, and lose 7 clocks per divide.
-                            If .getODivRatio(iOut) > 32 Then
+                            If .Mcount(iOut) > 32 Then
                                 fail = True
                                 errMsg = "Frequency for Follower-Driver too low (OUT" & Format(iOut) & ")." & vbCrLf & "Solution not Found."
                                 Return fail
                             Else
-                                delay1(iOut) -= CShort(.getODivRatio(iOut)) * 7
+                                delay1(iOut) -= CShort(.Mcount(iOut)) * 7
                             End If
                         End If
                     End If

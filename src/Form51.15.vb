@@ -80,7 +80,7 @@ Partial Public Class Form51
 
             If .RAO = 0 Then '(or PDREQ=0)= average N/F (else the value in the N register is all there is) (v.30)
                 N = .N
-            Else : N = .N * .Pcount * .POH(0)
+            Else : N = .N * .Pcount * .Mcount(0)
             End If
         End With
         FiltParams.BW = BW
@@ -151,7 +151,7 @@ Partial Public Class Form51
     ''' </summary>
     Private Sub CopyLoopToSysMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyLoopToSysMenuItem.Click
         With Regs6951
-            .readRegs()
+            .readRegs(1, 18)
             .AutoWrite = False
             .AutoRead = False
             .CPMID = 0
@@ -205,7 +205,7 @@ Partial Public Class Form51
                 .AUTOCAL = 0            'Disable Autocal when PDREQ
             Else : .AUTOCAL = 1         'Re-enable the AutoCal
             End If
-            .set_regs(1, 186)     'Lower everything from 187 down to 1
+            .regs(1) = 186     'Lower everything from 187 down to 1
             ' The system reference is synced to the design reference before the registers are
             ' written. CopySysToLoop does the reverse.
             settings.FrefSysMHz = Convert.ToDouble(settings.FrefMHz)  'ODD: Make sure Fref is right. (Sweep earlier in new design?)

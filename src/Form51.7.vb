@@ -13,8 +13,8 @@ Partial Public Class Form51
         RAOLineShape.Hide()
         NoRAOLineShape.Show()
 
-        settings.initConstSettings(settings)
-        settings.initVarSettings(settings, dC)
+        initConstSettings(settings)
+        initVarSettings(settings, dC)
 
         ' The index in regBoxes is the register number 0 to 0x13. Every 0-to-19 loop and every
         ' button-name lookup relies on this list staying in register order.

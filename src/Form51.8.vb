@@ -162,7 +162,7 @@ Partial Public Class Form51
     End Sub
 
     'handles output inversion flag changes
-    Private Sub OinvBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal senderIndex As Short = 0, Optional ByVal writePart As Boolean = True)
+    Private Sub OinvBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal senderIndex As Short = 0, Optional ByVal writePart As Boolean = True) Handles OINV0Box.CheckedChanged, OINV1Box.CheckedChanged, OINV2Box.CheckedChanged, OINV3Box.CheckedChanged, OINV4Box.CheckedChanged
         If SuspendEvents Then Exit Sub
         If Not sender Is Nothing Then
             Dim box As CheckBox = sender
@@ -187,7 +187,7 @@ Partial Public Class Form51
     End Sub
 
     'handles mute flag changes
-    Private Sub MuteBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal senderIndex As Short = 0, Optional ByVal writePart As Boolean = True)
+    Private Sub MuteBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal senderIndex As Short = 0, Optional ByVal writePart As Boolean = True) Handles MUTE0Box.CheckedChanged, MUTE1Box.CheckedChanged, MUTE2Box.CheckedChanged, MUTE3Box.CheckedChanged, MUTE4Box.CheckedChanged
         If SuspendEvents Then Exit Sub
         If Not sender Is Nothing Then
             Dim box As CheckBox = sender
@@ -292,7 +292,7 @@ Partial Public Class Form51
     End Sub
 
     'handles changes to MTDFREQ
-    Private Sub MDBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal sendIndex As Short = 0)
+    Private Sub MDBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal sendIndex As Short = 0) Handles MD0Box.SelectedIndexChanged, MD1Box.SelectedIndexChanged, MD2Box.SelectedIndexChanged, MD3Box.SelectedIndexChanged, MD4Box.SelectedIndexChanged
         If SuspendEvents Then Exit Sub
         If Not sender Is Nothing Then
             Dim box As ComboBox = sender
@@ -587,7 +587,7 @@ Partial Public Class Form51
     End Sub
 
     'handles BST flag changes
-    Private Sub BSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub BSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles BSTBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             .AutoWrite = writePart
@@ -605,7 +605,7 @@ Partial Public Class Form51
     End Sub
 
     'handles FILT flag changes
-    Private Sub FILTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub FILTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles FILTBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             .AutoWrite = writePart
@@ -622,7 +622,7 @@ Partial Public Class Form51
         End With
     End Sub
 
-    Private Sub PDREFPKBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub PDREFPKBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDREFPKBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             .AutoWrite = writePart
@@ -640,7 +640,7 @@ Partial Public Class Form51
     End Sub
 
     'handles cpwide flag changes
-    Private Sub CPWIDEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPWIDEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPWIDEBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             .AutoWrite = writePart
@@ -659,7 +659,7 @@ Partial Public Class Form51
     End Sub
 
     'handles cprst flag changes
-    Private Sub CPRSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPRSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPRSTBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             If CPRSTBox.Checked = False Then
@@ -684,7 +684,7 @@ Partial Public Class Form51
     End Sub
 
     'handles cpup flag changes
-    Private Sub CPUPBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPUPBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPUPBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             If CPUPBox.Checked = False Then
@@ -705,7 +705,7 @@ Partial Public Class Form51
     End Sub
 
     'handles cpdn flag changes
-    Private Sub CPDNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPDNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPDNBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             If CPDNBox.Checked = False Then
@@ -726,7 +726,7 @@ Partial Public Class Form51
     End Sub
 
     'handles CP changes
-    Private Sub CPBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPBox.SelectedIndexChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             .AutoWrite = writePart
@@ -763,7 +763,7 @@ Partial Public Class Form51
     End Sub
 
     'handles cpmid flag changes
-    Private Sub CPMIDBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPMIDBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPMIDBox.CheckedChanged
         If SuspendEvents Then Exit Sub
         With Regs6951
             If CPMIDBox.Checked = False Then

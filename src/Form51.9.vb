@@ -8,7 +8,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking a STAT LKWIN Box
     Private Sub LKWINBox_SelectedIndexChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles LKWINBox.SelectedIndexChanged
 
         If SuspendEvents Then Return
 
@@ -43,7 +43,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking a STAT LKCT Box
     Private Sub LKCTBox_SelectedIndexChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles LKCTBox.SelectedIndexChanged
 
         If SuspendEvents Then Return
 
@@ -74,7 +74,7 @@ Partial Public Class Form51
     ' General event handler used when clicking a STAT Check Box
     Private Sub statRegBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
         Optional ByVal e As System.EventArgs = Nothing, Optional ByVal senderIndex As Short = Nothing, _
-        Optional ByVal writePart As Boolean = True)
+        Optional ByVal writePart As Boolean = True) Handles stat0Box.CheckedChanged, stat1Box.CheckedChanged, stat2Box.CheckedChanged, stat3Box.CheckedChanged, stat4Box.CheckedChanged, stat5Box.CheckedChanged, stat6Box.CheckedChanged
 
         If SuspendEvents Then Return
 
@@ -118,7 +118,7 @@ Partial Public Class Form51
     ' General event handler used when clicking a x Check Box
     Private Sub xBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
         Optional ByVal e As System.EventArgs = Nothing, Optional ByVal senderIndex As Short = Nothing, _
-        Optional ByVal writePart As Boolean = True)
+        Optional ByVal writePart As Boolean = True) Handles x0Box.CheckedChanged, x1Box.CheckedChanged, x2Box.CheckedChanged, x3Box.CheckedChanged, x4Box.CheckedChanged, x5Box.CheckedChanged, x6Box.CheckedChanged, x7Box.CheckedChanged
 
         If SuspendEvents Then Return
 
@@ -313,7 +313,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking the RAO Check Box
     Private Sub RAOBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles RAOBox.CheckedChanged
 
         If SuspendEvents Then Return
 
@@ -360,7 +360,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking the PDALL Check Box
     Private Sub PDALLBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDALLBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -394,7 +394,7 @@ Partial Public Class Form51
     End Sub
     ' General event handler used when clicking the PDPLL Check Box
     Private Sub PDPLLBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDPLLBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -425,7 +425,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking the PDVCO Check Box
     Private Sub PDVCOBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDVCOBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -458,7 +458,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking the PDOUT Check Box
     Private Sub PDOUTBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDOUTBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -492,7 +492,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking the POR Check Box
     Private Sub PORBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PORBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -587,7 +587,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking the CAL Check Box
     Private Sub CALBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CALBox.CheckedChanged
 
         If SuspendEvents Then Return
         ' The current flag is saved and forced on so that setting CALBox.Checked in updateCALBox
@@ -636,7 +636,7 @@ Partial Public Class Form51
 
     ' General event handler used when clicking the AUTOCAL Check Box
     Private Sub AUTOCALBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles AUTOCALBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -838,7 +838,7 @@ Partial Public Class Form51
 
     ' General event handler used to update the ALC Charge Pump Enable Check Box
     Private Sub ALCENBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCENBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -865,7 +865,7 @@ Partial Public Class Form51
 
     ' General event handler used to update the ALC I Charge Pump ULOK Check Box
     Private Sub ALCULOKBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCULOKBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -891,7 +891,7 @@ Partial Public Class Form51
 
     ' General event handler used to update the ALC I Charge Pump ABS Check Box
     Private Sub ALCABSBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCABSBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951
@@ -918,7 +918,7 @@ Partial Public Class Form51
 
     ' General event handler used to update the ALC I Charge Pump Monitor Boxes
     Private Sub ALCMONBox_CheckedChanged(Optional ByVal sender As System.Object = Nothing, _
-        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+        Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCMONBox.CheckedChanged
 
         If SuspendEvents Then Return
         Dim OBDEREN As CALVERIO = Regs6951

@@ -252,7 +252,7 @@ Public Module plotting
             For np = 0 To 4 'loop thru all five outputs
                 ' A(np) is used as the output divide M, and the output noise is divided by M
                 ' squared, so it must be nonzero.
-                MvalArray(np) = CInt(.A(np))
+                MvalArray(np) = CInt(.Mcount(np))
                 LmOutFloor(np) = .CalcOutLm(np)
             Next
             ' Vn2sum receives the integrated single-sideband noise of each output over the plotted
@@ -362,7 +362,7 @@ Public Module plotting
                     ' among the synced ones. The plot length becomes ceil(2 · (tscale · (2.5·Adiv
                     ' + Rdiv) + refDelay + Rx)) points: Pcount 2, Adiv 4 and no delay or REF give
                     ' 40 points.
-                    If .A(y) > Adiv Then Adiv = CInt(.A(y))
+                    If .Mcount(y) > Adiv Then Adiv = CInt(.Mcount(y))
                     If .SyncEn(y) > 0 And .DLY(y) > Rdiv Then Rdiv = .DLY(y)
                     outSynCount += 1
                 End If
@@ -379,14 +379,14 @@ Public Module plotting
                 outSynCount += 1
                 ' This is the REF state length in points, split into floor and ceiling when it is
                 ' fractional: tscale 2, N 50, A(0) 4 and R 1 give 400.
-                Dim refRmax As Double = tscale * .N * .A(0) / .R
+                Dim refRmax As Double = tscale * .N * .Mcount(0) / .R
                 refMcount = CInt(Math.Floor(refRmax))
                 refAcount = CInt(Math.Ceiling(refRmax))
                 refDelay = 0
                 Rx = CInt(18 * tscale)
                 ' The variable is reused: from here on it is 2 · tscale · N · A(0), which becomes
                 ' refDelay when a SYNC trace is drawn.
-                refRmax = 2 * tscale * .N * .A(0) 'converted to ref periods
+                refRmax = 2 * tscale * .N * .Mcount(0) 'converted to ref periods
                 If .SR = 1 Or .SN = 1 Then 'syn preceding ref rise
                     syncSquiggle = True
                     outSynCount += 1
@@ -425,11 +425,11 @@ Public Module plotting
                             state0Count = CInt(Math.Ceiling(tscale))
                             state1Count = CInt(Math.Floor(tscale))
                         Case Else 'P=2 even
-                            state0Count = CInt(tscale * settings.A(y))
+                            state0Count = CInt(tscale * settings.Mcount(y))
                             state1Count = state0Count
                     End Select
                 Else 'M > 0
-                    state0Count = CInt(tscale * settings.A(y))
+                    state0Count = CInt(tscale * settings.Mcount(y))
                     state1Count = state0Count
                 End If
                 ' OUT0 is drawn without delay when the REF trace is shown, and so are unsynced
@@ -548,7 +548,7 @@ Public Module plotting
             ' ptY11dB is 20log N minus 2.2 dB, plus 20log(A(0) · Pcount) when RAO = 1.
             ptY11dB = dB20(.N) - 2.2
             If .RAO = 1 Then
-                ptY11dB += dB20(.A(0) * .Pcount) 'operates on output signal
+                ptY11dB += dB20(.Mcount(0) * .Pcount) 'operates on output signal
             End If
             ' For the noise model, the reference floor after R is summed in power with XdB, so the
             ' curve flattens at the detector floor.
@@ -1349,7 +1349,7 @@ Public Module plotting
                 If .RAO = 0 Then
                     genNdivComplex(Nx, .N)
                 Else
-                    genNdivComplex(Nx, .N * .Pcount * .A(0))
+                    genNdivComplex(Nx, .N * .Pcount * .Mcount(0))
                 End If
                 genPFDComplex(PFDx, .ICPmA * 0.001)
             End With
