@@ -14,7 +14,7 @@ Imports System.IO.Ports
 '''            address byte, register * 2 plus 1 for a read. A line may hold several frames. The
 '''            answer holds two hex digits for each R, in order, and an N for a frame or a byte the
 '''            chip does not acknowledge, so a line of writes alone is answered with an empty line.
-''' Example: "xS0BRRX" + vbCr reads registers 5 and 6; the answer is four hex digits, like "0590" + vbLf.
+''' Example: "xS0BRRX" + vbCr reads registers 5 and 6; the answer is four hex digits, like "042D" + vbLf.
 ''' </remarks>
 Public Class DC590
 
