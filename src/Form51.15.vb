@@ -361,9 +361,8 @@ Partial Public Class Form51
         ' getSettings is an Object converted with CBool. True means the buttons are being set from
         ' settings rather than by the user.
         If CBool(getSettings) = True Then                 'Receiving update, not changing it.
-            ' A FiltType equal to MaxFilt is lowered by one, so that value is never shown as
-            ' selected.
-            If settings.FiltType = CInt(My.Resources.MaxFilt) Then settings.FiltType -= 1               'if in integer mode prevent filter type 3
+            ' A FiltType above the three buttons is shown as type 3; types 1 to 3 stay as set.
+            If settings.FiltType > filterTypeButtons.Count Then settings.FiltType = CByte(filterTypeButtons.Count)
 
             ' FiltType 1 to 3 maps to list index 0 to 2. A FiltType of 0 or above the list size
             ' would be out of range.

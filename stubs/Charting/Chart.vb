@@ -450,7 +450,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         ''' <summary>A selection over more than one value zooms its axis to it when the axis is zoomable.</summary>
         Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
             If dragArea IsNot Nothing Then
-                DragTo(e)
+                ' The selection ends where the last mouse move left it; re-reading the pixel here
+                ' would, after a double-click has reset the view, give a new value and zoom again.
                 Dim a As ChartArea = dragArea, moved As Boolean = False, zoomed As Boolean = False
                 dragArea = Nothing
                 For Each c In {a.CursorX, a.CursorY}
