@@ -167,7 +167,7 @@ Partial Public Class Form51
         If getSetting Then
             val = Me.settings.R
         Else
-            val = Me.toDec(RDsgnBox.Text)
+            val = Me.toDec(RDsgnBox.Text, False)
             ' R is clamped to 1..63 and truncated. For example, 0 gives 1 and 100 gives 63.
             val = Int(limit(val, CByte(1), CByte(63)))
             ' Bandwidth suggestions are refreshed only when R actually changes and events are not
@@ -201,7 +201,7 @@ Partial Public Class Form51
         If getSetting Then
             val = Me.settings.N
         Else
-            val = Me.toDec(NDsgnBox.Text)
+            val = Me.toDec(NDsgnBox.Text, False)
             ' The N bounds come from dC.NDMIN(1) and dC.NDMAX(0). Unlike R, N is stored even when
             ' unchanged, and no suggestions are refreshed.
             val = Int(limit(val, dC.NDMIN(1), dC.NDMAX(0)))    'ncp  
@@ -285,7 +285,7 @@ Partial Public Class Form51
             If getSetting Then
                 value = .DLY(index)
             Else
-                value = Me.toDec(DLYDsgnBoxes(index).Text)
+                value = Me.toDec(DLYDsgnBoxes(index).Text, False)
                 ' The delay is clamped to 0..255 and truncated. It is stored even while the box is
                 ' disabled, unlike the delay target, which is zeroed.
                 value = Int(limit(value, CByte(0), CByte(255)))

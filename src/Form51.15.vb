@@ -302,7 +302,8 @@ Partial Public Class Form51
     End Sub
     '------------help/troubleshoot menu cick events-------------------------------------
     Private Sub HelpMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click
-        Help.ShowHelp(Me, "LanvaLor.chm")
+        ' Mono hands the name to the viewer as given; .NET looks for it beside the program.
+        Help.ShowHelp(Me, My.Computer.FileSystem.CombinePath(Application.StartupPath, "LanvaLor.chm"))
     End Sub
 
     Private Sub TroubleshootMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TroubleshootMenuItem.Click
@@ -361,8 +362,8 @@ Partial Public Class Form51
         ' getSettings is an Object converted with CBool. True means the buttons are being set from
         ' settings rather than by the user.
         If CBool(getSettings) = True Then                 'Receiving update, not changing it.
-            ' A FiltType above the three buttons is shown as type 3; types 1 to 3 stay as set.
-            If settings.FiltType > filterTypeButtons.Count Then settings.FiltType = CByte(filterTypeButtons.Count)
+            ' A FiltType above MaxFilt is lowered by one, so it is never shown past the last type.
+            If settings.FiltType > CInt(My.Resources.MaxFilt) Then settings.FiltType -= 1               'prevent a filter type past MaxFilt
 
             ' FiltType 1 to 3 maps to list index 0 to 2. A FiltType of 0 or above the list size
             ' would be out of range.

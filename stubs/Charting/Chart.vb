@@ -354,8 +354,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 If ax.IsX Then
                     DrawText(g, kv.Value, font, Color.Black, New RectangleF(q - 100, p.Bottom + out + 2, 200, lh), StringAlignment.Center, StringAlignment.Near)
                 Else
-                    maxW = Math.Max(maxW, g.MeasureString(kv.Value, font).Width)
-                    DrawText(g, kv.Value, font, Color.Black, New RectangleF(p.Left - out - 202, q - lh / 2, 200, lh), StringAlignment.Far, StringAlignment.Center)
+                    Dim sz As SizeF = g.MeasureString(kv.Value, font)   ' a label may have two lines (time plot's "NOT SYNCd")
+                    maxW = Math.Max(maxW, sz.Width)
+                    DrawText(g, kv.Value, font, Color.Black, New RectangleF(p.Left - out - 202, q - sz.Height / 2, 200, sz.Height), StringAlignment.Far, StringAlignment.Center)
                 End If
             Next
             If ax.Title = "" Then Return
