@@ -339,7 +339,7 @@ Partial Public Class Form51
     End Sub
 
     'handles clock selection changes
-    Private Sub MCBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal sendIndex As Short = 0)
+    Private Sub MCBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal sendIndex As Short = 0) Handles MC0Box.SelectedIndexChanged, MC1Box.SelectedIndexChanged, MC2Box.SelectedIndexChanged, MC3Box.SelectedIndexChanged, MC4Box.SelectedIndexChanged
         If SuspendEvents Then Exit Sub
         If Not sender Is Nothing Then
             Dim box As ComboBox = sender

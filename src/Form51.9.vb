@@ -500,10 +500,12 @@ Partial Public Class Form51
         OBDEREN.AutoWrite = writePart   ' set the auto write feature of the part to match writePart
         OBDEREN.POR = -PORBox.Checked
 
-        ' After POR is set, all registers are read back, because the part's values may have
-        ' changed. This runs whatever writePart is.
-        updateAllSysBoxes(True)
-        ToolStripStatusText.Text = "POR Written... Values Updated..."
+        ' After POR is written, all registers are read back, because the part's values may have
+        ' changed.
+        If writePart Then
+            updateAllSysBoxes(True)
+            ToolStripStatusText.Text = "POR Written... Values Updated..."
+        End If
         OBDEREN = Nothing
 
     End Sub

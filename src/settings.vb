@@ -198,6 +198,7 @@ Public Module settings      'Parameters that define the settings for the synthes
 
             Catch ex As FileIO.MalformedLineException
                 MsgBox("Unable to read line " & ex.Message & vbCrLf & "Exiting ...")
+                loadNoiseData = True
             End Try
         End With
         Return loadNoiseData
@@ -733,7 +734,7 @@ Public Module settings      'Parameters that define the settings for the synthes
             Set(ByVal value As Byte)
                 If (value <> pB) Then
                     pB = value
-                    If (CInt(pB) < dC.BDList.Length) And pB >= 0 Then pBcount = CInt(dC.BDList(pB)) Else pBcount = 0
+                    If (CInt(pB) < dC.BDList.Length) And pB >= 0 Then pBcount = CInt(Val(dC.BDList(pB))) Else pBcount = 0
                     pInputsChanged = True
                 End If
             End Set

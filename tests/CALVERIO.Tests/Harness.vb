@@ -18,7 +18,7 @@ Friend Module Harness
                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToArray()
                                        Dim m As FieldInfo = f.GetType().GetField("msgbox_text", Flags)
                                        seen.Add(If(m Is Nothing, f.Text, CStr(m.GetValue(f))))
-                                       f.DialogResult = DialogResult.OK
+                                       If TypeOf f.AcceptButton Is Button Then CType(f.AcceptButton, Button).PerformClick() Else f.DialogResult = DialogResult.OK
                                    Next
                                End Sub
             t.Start()
@@ -32,11 +32,11 @@ Friend Module Harness
         c.GetType().GetMethod(name, Flags, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 
-    ' Types text into a box and presses a key (Enter commits, Up and Down step).
-    Friend Sub Type(box As Control, text As String, Optional key As Keys = Keys.Enter)
+    ' Types text into a box and presses a key (Enter commits, Up and Down step); returns the messages.
+    Friend Function Type(box As Control, text As String, Optional key As Keys = Keys.Enter) As List(Of String)
         If text IsNot Nothing Then box.Text = text
-        Raise(box, "OnKeyDown", New KeyEventArgs(key))
-    End Sub
+        Return Closing(Sub() Raise(box, "OnKeyDown", New KeyEventArgs(key)))
+    End Function
 
     ' A second view of the board, through its own CALVERIO, to read and write registers behind the window.
     Private probeC As CALVERIO
@@ -79,24 +79,27 @@ Friend Class Board
             Thread.Sleep(50)
         Next
         If record Then
-            Dim fs As New FileStream(Dev, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
-            Call New Thread(Sub() Serve(fs)) With {.IsBackground = True}.Start()
+            ' Reading and writing go through two streams: Mono's FileStream writes back what is
+            ' left in its read buffer when one stream does both on a terminal.
+            Dim inp As New FileStream(Dev, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
+            Dim out As New FileStream(Dev, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
+            Call New Thread(Sub() Serve(inp, out)) With {.IsBackground = True}.Start()
         Else
             Thread.Sleep(700) ' the stand-in's start under Mono, before the first identity query
         End If
     End Sub
 
-    Private Sub Serve(dev As FileStream)
+    Private Sub Serve(inp As FileStream, out As FileStream)
         Dim line As String = "", c As Integer
         Try
             Do
-                c = dev.ReadByte()
+                c = inp.ReadByte()
                 If c < 0 Then Exit Do
                 If c <> 13 Then line &= ChrW(c) : Continue Do
                 Dim a As String = If(line = "i", "DC590,REC", If(line = "e", "CALVERIO", Nothing))
                 If a Is Nothing Then SyncLock Lines : Lines.Add(line) : End SyncLock : a = Answer(line)
                 line = ""
-                If a IsNot Nothing Then dev.Write(Text.Encoding.ASCII.GetBytes(a & vbLf), 0, a.Length + 1) : dev.Flush()
+                If a IsNot Nothing Then out.Write(Text.Encoding.ASCII.GetBytes(a & vbLf), 0, a.Length + 1) : out.Flush()
             Loop
         Catch ex As IOException
         End Try
@@ -121,6 +124,7 @@ Public MustInherit Class Window
         Start = Closing(Sub() Form = Global.CALVERIO.My.MyProject.Forms.Form51)
         Status = Form.ToolStripStatusText.Text
         Form.Show()
+        Form.Location = New Drawing.Point(0, 0) ' on the screen whole, where printing takes its picture
         Application.DoEvents()
     End Sub
 

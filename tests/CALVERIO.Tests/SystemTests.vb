@@ -37,6 +37,8 @@ Public Class SystemTests
         Assert.Equal("Initialized.  DC590 found.  CALVERIO found.", w.Status)
         Assert.Equal(" 1) CALVERIO (STANDIN1)", f.DC590MenuItem0.Text)
         Assert.False(f.DC590MenuItem1.Visible)
+        ' readLineArgs loads the first command-line argument: here the runner's, the test assembly.
+        Assert.Equal("Unable to open file for reading...", w.Start(1))
     End Sub
 
     <Fact>
