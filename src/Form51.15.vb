@@ -313,10 +313,11 @@ Partial Public Class Form51
     Private Sub CALVERIOQSGMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CALVERIOQSGMenuItem.Click
         Dim file As String = "dc2248.pdf"                         'as a string for the name only
         ' Resolved against the executable's folder, so the lookup does not depend on the working
-        ' directory. Process.Start opens the PDF with the associated viewer.
+        ' directory. Process.Start opens the PDF with the associated viewer; Mono on Linux can't
+        ' start a document itself, so the desktop's opener, xdg-open, is started there.
         Dim fileWPath As String = My.Computer.FileSystem.CombinePath(Application.StartupPath, file)   'as a string for combined name and path
         If My.Computer.FileSystem.FileExists(fileWPath) = True Then  'as part of the IF to make sure exists
-            Process.Start(fileWPath)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & fileWPath & """") Else Process.Start(fileWPath)
         Else : MsgBox(file & " not found in" & vbCrLf & fileWPath, MsgBoxStyle.Exclamation)
         End If
     End Sub

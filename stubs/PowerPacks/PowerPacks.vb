@@ -240,6 +240,8 @@ Namespace Microsoft.VisualBasic.PowerPacks
                                                   Dim h As Integer = If(ps.Landscape, ps.PaperSize.Width, ps.PaperSize.Height)
                                                   Dim m As New Rectangle(ps.Margins.Left, ps.Margins.Top, w - ps.Margins.Left - ps.Margins.Right, h - ps.Margins.Top - ps.Margins.Bottom)
                                                   Dim k As Double = Math.Min(m.Width / img.Width, m.Height / img.Height)
+                                                  ' Mono's preview draws every page upright, landscape or not: the picture is kept inside it.
+                                                  If PrintAction = PrintAction.PrintToPreview Then k = Math.Min(k, (ps.PaperSize.Width - m.Left - ps.Margins.Right) / img.Width)
                                                   e.Graphics.DrawImage(img, m.Left, m.Top, CInt(img.Width * k), CInt(img.Height * k))
                                               End Sub
                     Select Case PrintAction
@@ -263,6 +265,9 @@ Namespace Microsoft.VisualBasic.PowerPacks
                 ' Control.DrawToBitmap under Mono paints the form alone, without its child controls, so the
                 ' picture is taken from the screen (the caller refreshes the form first). Where no window
                 ' manager draws a frame, the client area starts at the window's corner and is all there is.
+                ' Under X the menu or dialog just closed is still on the screen until the pending events
+                ' are handled, and the form repaints beneath it, so they are handled first.
+                Application.DoEvents()
                 Dim r As Rectangle = f.RectangleToScreen(f.ClientRectangle)
                 If opt = PrintOption.FullWindow AndAlso r.Location <> f.Location Then r = f.Bounds
                 Dim bmp As New Bitmap(r.Width, r.Height)
