@@ -14,7 +14,7 @@ so=$here/bin/modemlines.so
 link=/dev/ttyUSB590
 
 if [ ! -e "$exe" ] || [ "$here/DC590Board.vb" -nt "$exe" ] || [ "$here/dc590.vbproj" -nt "$exe" ]; then
-    flock /tmp/calverio-build.lock dotnet build -nologo -v q "$here/dc590.vbproj" >&2
+    dotnet build -nologo -v q "$here/dc590.vbproj" >&2
 fi
 if [ ! -e "$so" ] || [ "$here/modemlines.c" -nt "$so" ]; then
     mkdir -p "$here/bin"
