@@ -250,7 +250,7 @@ Public Module plotting
             End With
             'now generate the plot data for the outputs
             For np = 0 To 4 'loop thru all five outputs
-                ' A(np) is used as the output divide M, and the output noise is divided by M
+                ' Mcount(np) is used as the output divide M, and the output noise is divided by M
                 ' squared, so it must be nonzero.
                 MvalArray(np) = CInt(.Mcount(np))
                 LmOutFloor(np) = .CalcOutLm(np)
@@ -378,13 +378,13 @@ Public Module plotting
                 refSquiggle = True
                 outSynCount += 1
                 ' This is the REF state length in points, split into floor and ceiling when it is
-                ' fractional: tscale 2, N 50, A(0) 4 and R 1 give 400.
+                ' fractional: tscale 2, N 50, Mcount(0) 4 and R 1 give 400.
                 Dim refRmax As Double = tscale * .N * .Mcount(0) / .R
                 refMcount = CInt(Math.Floor(refRmax))
                 refAcount = CInt(Math.Ceiling(refRmax))
                 refDelay = 0
                 Rx = CInt(18 * tscale)
-                ' The variable is reused: from here on it is 2 · tscale · N · A(0), which becomes
+                ' The variable is reused: from here on it is 2 · tscale · N · Mcount(0), which becomes
                 ' refDelay when a SYNC trace is drawn.
                 refRmax = 2 * tscale * .N * .Mcount(0) 'converted to ref periods
                 If .SR = 1 Or .SN = 1 Then 'syn preceding ref rise
@@ -415,7 +415,7 @@ Public Module plotting
             If Not (settings.MpoweredDown(y) Or settings.M_Lock(y)) Then
                 If settings.M(y) = 0 Then
                     ' For M = 0 the state lengths depend on P. P = 1 and P = 3 split tscale into
-                    ' floor and ceiling in opposite order, and any other P uses tscale · A(y) for
+                    ' floor and ceiling in opposite order, and any other P uses tscale · Mcount(y) for
                     ' both states.
                     Select Case settings.P
                         Case 1
@@ -545,7 +545,7 @@ Public Module plotting
             XdB = .LmNorm + dB10(Fpfd) 'the in-band noise from the phase detector
             ' The reference noise is lowered by 10log R before the comparison.
             RdB = dB10(.R)
-            ' ptY11dB is 20log N minus 2.2 dB, plus 20log(A(0) · Pcount) when RAO = 1.
+            ' ptY11dB is 20log N minus 2.2 dB, plus 20log(Mcount(0) · Pcount) when RAO = 1.
             ptY11dB = dB20(.N) - 2.2
             If .RAO = 1 Then
                 ptY11dB += dB20(.Mcount(0) * .Pcount) 'operates on output signal
@@ -1339,7 +1339,7 @@ Public Module plotting
 
         ''' <summary>
         ''' Nx holds 1/N as a real number, and PFDx holds Icp / 2π in A/rad with Icp given in mA.
-        ''' With RAO = 1 the divider ratio is N · Pcount · A(0).
+        ''' With RAO = 1 the divider ratio is N · Pcount · Mcount(0).
         ''' </summary>
         Public Sub genPLLFuncs(ByRef Nx As complex, _
         ByRef PFDx As complex, _
