@@ -1892,10 +1892,12 @@ Public Module plotting
         'performs a complex parallel operation on this and the input value: returns (this || value)
         'z1 || z2 = (1/z1 + 1/z2)^-1
         Public Sub parallel(ByVal value As complex)
-            ' value is a reference type, so the caller's object is left inverted after this call.
-            value.invert()
+            ' value is a reference type, so its inverse is taken on a copy to leave the caller's as it is.
+            Dim valueInv As New complex
+            valueInv.copy(value)
+            valueInv.invert()
             invert()
-            add(value)
+            add(valueInv)
             invert()
         End Sub
         'performs normal inversion of the complex value (e.g.- (1+j5)^-1)

@@ -1,9 +1,9 @@
 Imports System.IO
 Imports System.Windows.Forms.DataVisualization.Charting
 
-' Jobs 10 to 15: the Loop tab's design and simulation and the Scope tab, on a window that found no
-' DC590 (these jobs work on the settings, not on the part); and the number and noise-file parsing
-' that the window's boxes and imports rest on.
+' Jobs 10 to 15 (14 below): the Loop tab's design and simulation and the Scope tab, on a window that
+' found no DC590 (these jobs work on the settings, not on the part); and the number and noise-file
+' parsing that the window's boxes and imports rest on.
 Public Class LoopTests
     Implements IClassFixture(Of PlainWindow)
     Private ReadOnly f As Form51
@@ -108,30 +108,6 @@ Public Class LoopTests
     End Sub
 
     <Fact>
-    Public Sub Job14_PhaseNoisePlotFollowsTheGraphSettings()
-        f.LoopDesignSimTab.SelectedTab = f.SimTabPage
-        Type(f.StartGraphBox, "1")
-        Type(f.StopGraphBox, "10")
-        Type(f.PointsGraphBox, "41")
-        f.OutputPlotListBox.SetItemChecked(1, False)
-        f.TotalNoiseButton.Checked = True
-        Closing(Sub() f.PlotButton.PerformClick())
-        Dim s0 As Series = f.plotChart1.Series(0)
-        Assert.Equal({"OUT0", "41", "1000", "10000000"}, {s0.LegendText, CStr(s0.Points.Count), CStr(s0.Points(0).XValue), CStr(s0.Points.Last().XValue)})
-        Assert.Equal(0, f.plotChart1.Series(1).Points.Count)
-        f.OutputPlotListBox.SetItemChecked(1, True)
-        f.RefNoiseButton.Checked = True
-        Closing(Sub() f.PlotButton.PerformClick())
-        Assert.Equal("Ref @ Fref", f.plotChart1.Series(0).LegendText)
-        Dim x As Integer = f.plotChart1.Width \ 2
-        Dim y = Enumerable.Range(0, f.plotChart1.Height).First(Function(v) f.plotChart1.HitTest(x, v).ChartElementType = ChartElementType.DataPoint)
-        Raise(f.plotChart1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Dim pointText As Annotation = f.plotChart1.Annotations("pointText")
-        Assert.True(pointText.Visible)
-        Assert.StartsWith("(", CType(pointText, TextAnnotation).Text)
-    End Sub
-
-    <Fact>
     Public Sub Job15_TimePlotCursorsZoomAndDoubleClick()
         f.LoopDesignSimTab.SelectedTab = f.ScopeTabPage
         Closing(Sub() f.plotTimeButton.PerformClick())
@@ -199,5 +175,43 @@ Public Class LoopTests
         Assert.EndsWith("|True", load("1000 -100" & vbLf & """2000 -110"))
         dlg.FileName = ""
         Assert.True(loadNoiseData(dlg, s, 0))
+    End Sub
+End Class
+
+' Job 14 on a window of its own, so that it plots the start-up design.
+Public Class PhaseNoiseTests
+    Implements IClassFixture(Of PlainWindow)
+    Private ReadOnly f As Form51
+
+    Sub New(w As PlainWindow)
+        f = w.Form
+        f.MainTabControl.SelectedTab = f.LoopTabPage
+        f.LoopDesignSimTab.SelectedTab = f.SimTabPage
+    End Sub
+
+    <Fact>
+    Public Sub Job14_PhaseNoisePlotFollowsTheGraphSettings()
+        Type(f.StartGraphBox, "1")
+        Type(f.StopGraphBox, "10")
+        Type(f.PointsGraphBox, "121")
+        f.OutputPlotListBox.SetItemChecked(1, False)
+        f.TotalNoiseButton.Checked = True
+        Closing(Sub() f.PlotButton.PerformClick())
+        Dim s0 As Series = f.plotChart1.Series(0)
+        Assert.Equal({"OUT0", "121", "1000", "10000000"}, {s0.LegendText, CStr(s0.Points.Count), CStr(s0.Points(0).XValue), CStr(s0.Points.Last().XValue)})
+        ' The start-up design's OUT0 (Fref 100 MHz, R 1, N 48, P 2, filter type 2) at 100 kHz, worked
+        ' out by hand from the program's noise formulas.
+        Assert.Equal({"100000", "-114.640"}, {CStr(s0.Points(60).XValue), s0.Points(60).YValues(0).ToString("0.000")})
+        Assert.Equal(0, f.plotChart1.Series(1).Points.Count)
+        f.OutputPlotListBox.SetItemChecked(1, True)
+        f.RefNoiseButton.Checked = True
+        Closing(Sub() f.PlotButton.PerformClick())
+        Assert.Equal("Ref @ Fref", f.plotChart1.Series(0).LegendText)
+        Dim x As Integer = f.plotChart1.Width \ 2
+        Dim y = Enumerable.Range(0, f.plotChart1.Height).First(Function(v) f.plotChart1.HitTest(x, v).ChartElementType = ChartElementType.DataPoint)
+        Raise(f.plotChart1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Dim pointText As Annotation = f.plotChart1.Annotations("pointText")
+        Assert.True(pointText.Visible)
+        Assert.StartsWith("(", CType(pointText, TextAnnotation).Text)
     End Sub
 End Class
