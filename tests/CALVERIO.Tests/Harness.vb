@@ -8,7 +8,7 @@ Imports System.Threading
 Friend Module Harness
     Friend ReadOnly Root As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Harness).Assembly.Location), "../../../../.."))
     Friend Const Link As String = "/dev/ttyUSB590"
-    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Friend Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     ' Runs act while a timer answers every modal dialog with OK; returns each message or caption.
     Friend Function Closing(act As Action) As List(Of String)

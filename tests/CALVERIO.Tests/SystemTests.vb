@@ -107,7 +107,7 @@ Public Class SystemTests
         Type(f.RTextBox, "3")
         Assert.True(f.ToolTipCPActive.Active)
         ' The alert pops up with CPMID's warning (Mono's ToolTip shows it in its tooltip_window).
-        Dim alert As Control = GetType(ToolTip).GetField("tooltip_window", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.ToolTipCPActive)
+        Dim alert As Control = GetType(ToolTip).GetField("tooltip_window", Flags).GetValue(f.ToolTipCPActive)
         Assert.StartsWith("CPMID is set", alert.Text)
         Tick(False, f.CPMIDBox)
         Type(f.RTextBox, "3")
