@@ -170,8 +170,11 @@ Public Class CALVERIO
                 ' This is reached only when the port opened and write590 returned 0.
                 If calWrite = True Then pCalibrated = True
             End If
+        Else
+            status = -1
         End If
-        ' The result is 1 after write590 reports an error and 0 in every other case.
+        ' The result is 1 after write590 reports an error, -1 when the port did not open, and 0
+        ' otherwise.
         writeRegs = status
     End Function
     '// This function constructs the DC590 write string.
@@ -205,11 +208,11 @@ Public Class CALVERIO
         port = DC590.open590(showDialog)
         If port > 0 Then
             status = DC590.getPostageEE(port) 'getPostageEE fills DC590.EE590
-            status = DC590.close590(port)
+            status = status Or DC590.close590(port)
             If status Then
                 If showDialog = True Then MsgBox(" COM Error reading from part." & StrDup(2, vbCrLf) & "Is the ribbon cable connected?")
                 ' The results are 0 for success, -1 when the port did not open, and -3 when
-                ' close590 reports an error.
+                ' getPostageEE or close590 reports an error.
                 Return -3
             End If
             readEE = 0
@@ -299,8 +302,8 @@ Public Class CALVERIO
 
         status = DC590.read590(port, sendString, recString, numBytesBuf, 1) ' Gets data into module data variable
         ' getPostageEE runs before close590 so that it uses the same open port.
-        If readEE = True Then status = DC590.getPostageEE(port)
-        status = DC590.close590(port)
+        If readEE = True Then status = status Or DC590.getPostageEE(port)
+        status = status Or DC590.close590(port)
         '// If numBytesBuf is not equal to numBytes, we have a comm error
         '// If comm error occurred, display error message
         If status <> 0 Or numBytesBuf <> numBytes Then
@@ -1122,8 +1125,7 @@ Public Class CALVERIO
             pAddr = &H13
             'PART number(11) retrieved from lower nibble on chip, their low nibble is always $B
             If pAutoRead Then pStat = readRegs(pAddr, pAddr)
-            pStat = getBits(pRegs(pAddr), 3, 0)
-            PART = CByte(pStat)
+            PART = CByte(getBits(pRegs(pAddr), 3, 0))
         End Get
         Set(ByVal value As Byte)
             pAddr = &H13

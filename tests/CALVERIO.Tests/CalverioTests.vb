@@ -78,7 +78,7 @@ Public Class CalverioTests
     <Fact>
     Public Sub ShortMissingAndRefusedRepliesLeaveTheCache()
         Dim c As New CALVERIO
-        Assert.Equal(-1, c.readRegs(0, 1, False, False))
+        Assert.Equal({-1, -1}, {c.readRegs(0, 1, False, False), c.writeRegs(0, 1, False, False)})
         Using dev As New Board(record:=True)
             c = New CALVERIO
             c.regs(3) = 7
