@@ -723,10 +723,9 @@ Partial Public Class Form51
                 If getSetting Then
                     Capacitance = .CpNF
                 Else
-                    ' Val reads only a leading number with a period as decimal point, regardless
-                    ' of culture. So "1,5" gives 1, and "abc" gives 0, which the clamp raises to
-                    ' 0.02.
-                    Capacitance = Val(Trim(CpDsgnBox.Text))
+                    ' The text is parsed as in the other filter boxes, then clamped to
+                    ' 0.02..10000 nF.
+                    Capacitance = Me.parseDbl(Trim(CpDsgnBox.Text))
                     Capacitance = limit(Capacitance, 0.02, 10000)
                 End If
                 CpDsgnBox.Text = Me.stringRound(Capacitance, 3, 0, 1)   'ncp
