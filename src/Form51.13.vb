@@ -148,8 +148,8 @@ Partial Public Class Form51
         Dim pIndex As Byte = CByte(settings.PartIndex)
         Dim labelStr As String = ""
 
-        Dim normFont As New Font(FpfdCalcBox.Font, FontStyle.Regular)
-        Dim boldFont As New Font(FpfdCalcBox.Font, FontStyle.Regular)
+        Static normFont As New Font(FpfdCalcBox.Font, FontStyle.Regular)
+        Static boldFont As New Font(FpfdCalcBox.Font, FontStyle.Bold)
 
         ' Layout is suspended so the many font and text changes are applied in one pass.
         SuspendLayout()
