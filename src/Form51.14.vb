@@ -590,6 +590,7 @@ Partial Public Class Form51
                     End Select
 
                     minDelay = Min(minDelay, DlyComp)
+                    delay1(iOut) = DlyComp
 
                 End If
             Next
@@ -598,20 +599,17 @@ Partial Public Class Form51
             ' is added to every active output so the most negative one lands at 0.
             DlyComp = CShort(Max(0, -minDelay))
 
-            '   - Also subtract 7 clocks when in Follower-Driver Mode.
             For iOut = 0 To 4
-                If delay1(iOut) >= 0 Then
+                If Not (CDbl(.FoutMHz(iOut)) = 0 Or .Sync(iOut) = 0 Or (.RAO = 1 And iOut = 0)) Then
                     delay1(iOut) += DlyComp
                     If .SyncMD = 0 Then
                         If .FlDrv(iOut) Then
                             ' Follower-Driver outputs in controller mode need an output divide of
-                            ' 32 or less, and lose 7 clocks per divide.
+                            ' 32 or less; their 7 clocks per divide are already taken off above.
                             If .Mcount(iOut) > 32 Then
                                 fail = True
                                 errMsg = "Frequency for Follower-Driver too low (OUT" & Format(iOut) & ")." & vbCrLf & "Solution not Found."
                                 Return fail
-                            Else
-                                delay1(iOut) -= CShort(.Mcount(iOut)) * 7
                             End If
                         End If
                     End If

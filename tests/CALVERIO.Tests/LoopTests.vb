@@ -43,6 +43,15 @@ Public Class LoopTests
         Assert.Equal(2UI, f.settings.R)
         Assert.Equal({491.52D, 245.76D, 0D, 0D, 0D}, Outs())
         Assert.Contains("Solution Not Found.", Plan("100", "250", "249").Last())
+        f.DelMdDsgnBox.SelectedIndex = 1
+        f.Sync1DsgnBox.SelectedIndex = 1
+        f.DlyTargUnit1Box.SelectedIndex = 0
+        Type(f.DlyTarg1DsgnBox, "40")
+        Plan("100", "250", "125")
+        ' With RAO a delay is rounded down to 18 plus whole periods of N · M0 clocks (5 · 8 here).
+        Assert.Equal(18, f.settings.DLY(1))
+        f.Sync1DsgnBox.SelectedIndex = 0
+        f.DelMdDsgnBox.SelectedIndex = 0
     End Sub
 
     <Fact>
