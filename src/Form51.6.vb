@@ -183,8 +183,11 @@ Partial Public Class Form51
                 ' Drawing the whole source rectangle into the larger destination rectangle
                 ' stretches the image by the DPI scale.
                 sysGraphics.DrawImage(sysOrigBmp, sysDestRect, sysSrcRect, GraphicsUnit.Pixel)
+                Dim sysOldImg As Image = .BackgroundImage
                 .BackgroundImage = sysNewBmp
                 sysGraphics.Dispose()
+                sysOrigBmp.Dispose()
+                sysOldImg.Dispose()
             End With
 
             ' The line shapes sit over the scaled artwork, so their end points get the same X and
@@ -214,8 +217,11 @@ Partial Public Class Form51
                 loopNewBmp = New Bitmap(CInt(imgWidth), CInt(imgHeight))
                 loopGraphics = Graphics.FromImage(loopNewBmp)
                 loopGraphics.DrawImage(loopOrigBmp, loopDestRect, loopSrcRect, GraphicsUnit.Pixel)
+                Dim loopOldImg As Image = .BackgroundImage
                 .BackgroundImage = loopNewBmp
                 loopGraphics.Dispose()
+                loopOrigBmp.Dispose()
+                loopOldImg.Dispose()
             End With
 
             Me.ResumeLayout()
