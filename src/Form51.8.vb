@@ -430,10 +430,9 @@ Partial Public Class Form51
         Dim RAO, PDtemp As Integer
         Dim OP As Boolean
         Dim fIn1String As String = ""
-        Dim FoutActive, FoutOff As Font
         ' Both fonts are Regular, so the on and off states differ only in colour.
-        FoutActive = New Font(RefTextBox.Font, FontStyle.Regular)
-        FoutOff = New Font(RefTextBox.Font, FontStyle.Regular)
+        Static FoutActive As Font = New Font(RefTextBox.Font, FontStyle.Regular)
+        Static FoutOff As Font = New Font(RefTextBox.Font, FontStyle.Regular)
         Dim PartIndex As Short = settings.PartIndex
         FREQref = parseDec(Trim(RefTextBox.Text))
         With Regs6951
