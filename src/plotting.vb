@@ -661,7 +661,7 @@ Public Module plotting
                     ' reads it back from Series(0).
                     With .Series(i)
                         'load the dTickScale into series property so it can be used by resizing routine
-                        .SetCustomProperty("dTickScale", Format(plotData.dTickScale))
+                        .SetCustomProperty("dTickScale", plotData.dTickScale.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         If i < plotData.numSeries Then
                             .Points.DataBindXY(plotData.xVals, plotData.yVals(i))
                             'Add distinct colors

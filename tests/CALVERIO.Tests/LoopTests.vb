@@ -138,6 +138,14 @@ Public Class LoopTests
         mouse("OnMouseDoubleClick", MouseButtons.Left, c.Width \ 2)
         Assert.False(c.ChartAreas(0).AxisX.ScaleView.IsZoomed)
         Assert.Equal({"", ""}, {f.oscChartX1Box.Text, f.oscChartX2Box.Text})
+        ' A system whose decimal separator is a comma plots it too.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Empty(Closing(Sub() f.plotTimeButton.PerformClick()))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Fact>
