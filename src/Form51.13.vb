@@ -70,9 +70,9 @@ Partial Public Class Form51
                 If getSetting Then
                     valL1 = .L1UH
                 Else
-                    ' Val reads only the leading numeric part of the text, and non-numeric text
-                    ' gives 0.
-                    valL1 = Val(Trim(L1DsgnBox.Text))
+                    ' The text is parsed as in the other filter boxes, and non-numeric text gives
+                    ' 0.
+                    valL1 = parseDbl(Trim(L1DsgnBox.Text))
                     valL1 = limit(valL1, 0.0, 1000.0)
                 End If
                 L1DsgnBox.Text = stringRound(valL1, 3, False, True, False)
@@ -470,7 +470,7 @@ Partial Public Class Form51
             If getSettings Then
                 max = settings.GraphYMax
             Else
-                max = Val(Trim(.Text))
+                max = parseDbl(Trim(.Text))
                 ' The max must stay above the stored min; a rejected entry keeps the stored max.
                 ' Accepted values are clamped to -200 to 200.
                 If max <= settings.GraphYMin Then
@@ -503,7 +503,7 @@ Partial Public Class Form51
             If getSettings Then
                 min = settings.GraphYMin
             Else
-                min = Val(Trim(YMinGraphBox.Text))
+                min = parseDbl(Trim(YMinGraphBox.Text))
                 ' The min must stay below the stored max; a rejected entry keeps the stored min.
                 If min >= settings.GraphYMax Then
                     MsgBox("Min value must be less than Max value")
