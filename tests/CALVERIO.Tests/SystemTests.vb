@@ -187,7 +187,7 @@ Public Class SystemTests
         f.HexButton.Checked = True
     End Sub
 
-    ' The Hidden tab's page and buttons are not in the window (Form51.7.vb removes the page and no
+    ' The Hidden tab's page and buttons are not in the window (Form51.RegisterBoxes.vb removes the page and no
     ' code joins its buttons), so this reaches the hidden registers through the window's cache.
     <Fact>
     Public Sub Job09_HiddenRegistersReadAndWriteEachAndAll()
