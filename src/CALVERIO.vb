@@ -207,12 +207,12 @@ Public Class CALVERIO
         Dim status As Integer
         port = DC590.open590(showDialog)
         If port > 0 Then
-            status = DC590.getPostageEE(port) 'getPostageEE fills DC590.EE590
+            status = DC590.getBoardEE(port) 'getBoardEE fills DC590.EE590
             status = status Or DC590.close590(port)
             If status Then
                 If showDialog = True Then MsgBox(" COM Error reading from part." & StrDup(2, vbCrLf) & "Is the ribbon cable connected?")
                 ' The results are 0 for success, -1 when the port did not open, and -3 when
-                ' getPostageEE or close590 reports an error.
+                ' getBoardEE or close590 reports an error.
                 Return -3
             End If
             readEE = 0
@@ -301,8 +301,8 @@ Public Class CALVERIO
         End If
 
         status = DC590.read590(port, sendString, recString, numBytesBuf, 1) ' Gets data into module data variable
-        ' getPostageEE runs before close590 so that it uses the same open port.
-        If readEE = True Then status = status Or DC590.getPostageEE(port)
+        ' getBoardEE runs before close590 so that it uses the same open port.
+        If readEE = True Then status = status Or DC590.getBoardEE(port)
         status = status Or DC590.close590(port)
         '// If numBytesBuf is not equal to numBytes, we have a comm error
         '// If comm error occurred, display error message

@@ -157,7 +157,7 @@ Public Class DC590
                 EE590(pCount) = ""
                 pPorts(pCount) = probes(i)
                 pCount += 1
-                getPostageEE(pCount)
+                getBoardEE(pCount)
                 close590(pCount)
             Else
                 Try
@@ -172,11 +172,11 @@ Public Class DC590
     End Function
 
     'reads the demo board's ID EEPROM through an open controller into its EE590 entry; 0 when read
-    Public Function getPostageEE(ByVal port As Integer) As Integer
+    Public Function getBoardEE(ByVal port As Integer) As Integer
         Dim recText As String = ""
         Dim numBytes As Integer
-        getPostageEE = read590(port, EECMD & vbCr, recText, numBytes)
-        If getPostageEE = 0 Then EE590(port - 1) = recText
+        getBoardEE = read590(port, EECMD & vbCr, recText, numBytes)
+        If getBoardEE = 0 Then EE590(port - 1) = recText
     End Function
 #End Region
 
