@@ -224,8 +224,8 @@ Partial Public Class Form51
             settings.SR = .SR
             settings.P = .PD
             For i As Int16 = 0 To 4
-                ' A powered-down channel leaves M and M_Lock untouched here, and MpoweredDown is
-                ' never set back to False.
+                ' A powered-down channel leaves M_Lock untouched here. Any other channel takes MD as
+                ' M, which also clears MpoweredDown.
                 If .MC(i) = 3 Then                  'If MC=3 (power down)
                     settings.MpoweredDown(i) = True
                 Else                                'not powered down
