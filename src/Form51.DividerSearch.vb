@@ -552,9 +552,10 @@ Partial Public Class Form51
             ' Convert delay settings to hi-speed clocks.
             Dim H_D_clk As Double = CDbl(1000 / .CalcFpdivMHz)
             Dim ODivRatio As Int16 = CShort(.Mcount(0))
+            Dim noDelay = Function(i As Int16) CDbl(.FoutMHz(i)) = 0 Or .Sync(i) = 0 Or (.RAO = 1 And i = 0)
 
             For iOut = 0 To 4
-                If CDbl(.FoutMHz(iOut)) = 0 Or .Sync(iOut) = 0 Or (.RAO = 1 And iOut = 0) Then
+                If noDelay(iOut) Then
                     ' -1 marks outputs that take no delay: powered down, not synced, or OUT0 under
                     ' RAO.
                     delay1(iOut) = -1
@@ -600,7 +601,7 @@ Partial Public Class Form51
             DlyComp = CShort(Max(0, -minDelay))
 
             For iOut = 0 To 4
-                If Not (CDbl(.FoutMHz(iOut)) = 0 Or .Sync(iOut) = 0 Or (.RAO = 1 And iOut = 0)) Then
+                If Not noDelay(iOut) Then
                     delay1(iOut) += DlyComp
                     If .SyncMD = 0 Then
                         If .FlDrv(iOut) Then
