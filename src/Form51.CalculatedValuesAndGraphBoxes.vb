@@ -70,8 +70,7 @@ Partial Public Class Form51
                 If getSetting Then
                     valL1 = .L1UH
                 Else
-                    ' The text is parsed as in the other filter boxes, and non-numeric text gives
-                    ' 0.
+                    ' The text is parsed as in the other filter boxes; non-numeric text gives 0.
                     valL1 = parseDbl(Trim(L1DsgnBox.Text))
                     valL1 = limit(valL1, 0.0, 1000.0)
                 End If

@@ -187,8 +187,8 @@ Public Class SystemTests
         f.HexButton.Checked = True
     End Sub
 
-    ' The Hidden tab's page and buttons are not in the window (Form51.RegisterBoxes.vb removes the page and no
-    ' code joins its buttons), so this reaches the hidden registers through the window's cache.
+    ' The Hidden tab's page and buttons are not in the window (Form51.RegisterBoxes.vb removes the page
+    ' and no code joins its buttons), so this reaches the hidden registers through the window's cache.
     <Fact>
     Public Sub Job09_HiddenRegistersReadAndWriteEachAndAll()
         With f.Regs6951
