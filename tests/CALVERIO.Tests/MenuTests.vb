@@ -116,8 +116,12 @@ Public Class MenuTests
     <Fact>
     Public Sub Job21_HelpMenu()
         Menu(f.AboutToolStripMenuItem)
+        ' The box describes the entry assembly: CALVERIO.exe when the program runs, the runner here.
+        Dim app As New ApplicationServices.AssemblyInfo(Reflection.Assembly.GetEntryAssembly())
+        Dim own As New ApplicationServices.AssemblyInfo(GetType(Form51).Assembly)
+        Assert.Equal({"CALVERIO", "1.0.0.0"}, {own.Title, own.Version.ToString()})
         With Global.CALVERIO.My.MyProject.Forms.AboutBox1
-            Assert.Equal({True, "About CALVERIO", "Version 1.0.0.0"}, {.Visible, .Text, .LabelVersion.Text})
+            Assert.Equal({True, "About " & app.Title, "Version " & app.Version.ToString()}, {.Visible, .Text, .LabelVersion.Text})
             .Close()
         End With
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", "/nonexistent/viewer")
