@@ -360,7 +360,7 @@ Public Module settings      'Parameters that define the settings for the synthes
 
     Public Sub loadSettingsFromFile(ByRef form As OpenFileDialog, ByRef settings As settingsClass, ByRef regs6951 As CALVERIO)
         'Load settings from binary file
-        Dim formatter As New BinaryFormatter
+        Dim formatter As New BinaryFormatter With {.Binder = New settingsFileBinder}
         Dim fStream As FileStream
         Dim i As Int16
         Dim n As Integer
@@ -436,6 +436,19 @@ Public Module settings      'Parameters that define the settings for the synthes
         End If
 
     End Sub
+
+    ' A settings file may hold only the types that saveSettingsToFile writes; any other type stops the load.
+    Private Class settingsFileBinder
+        Inherits Runtime.Serialization.SerializationBinder
+        Private Shared ReadOnly fileTypes As Type() = {GetType(settingsClass), GetType(oscSettings), GetType(filtSettings), GetType(plotting.plotData), GetType(Font), GetType(FontStyle), GetType(GraphicsUnit), GetType(Color), GetType(DataVisualization.Charting.ChartDashStyle)}
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            For Each fileType As Type In fileTypes
+                If (typeName = fileType.FullName) Then Return fileType
+            Next
+            Throw New Runtime.Serialization.SerializationException(typeName & " is not a settings type")
+        End Function
+    End Class
 
     Public Sub saveSettingsToFile(ByRef form As SaveFileDialog, ByRef settings As settingsClass, ByRef regs6951 As CALVERIO)
         'Save settings to binary file
