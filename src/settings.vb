@@ -14,7 +14,7 @@ Public Module settings      'Parameters that define the settings for the synthes
 
         With settings
             vcoA = .VCOparamsA(0)               'Preserves original 10M VCO settings
-            ReDim .VCOparamsA(2)                'Re-dim the array to 3 to make room for added 300 MHz VCOs (DC1971)
+            ReDim .VCOparamsA(2)                'Re-dim the array to 3, one VCO for each entry of dC.PARTIDS
             .VCOparamsA(0) = vcoA
             With .VCOparamsA(0)                'VCO A (424 - 591 MHz)
                 .FreqMinMHz = dC.FVCOMINMHZ(0)
@@ -38,6 +38,7 @@ Public Module settings      'Parameters that define the settings for the synthes
                 .LmOffsetKHz = dC.FOFFKHZ(1)
                 .Freq1fKHz = dC.F1FKHZ(0)
             End With
+            .VCOparamsA(2) = .VCOparamsA(0)     'The third part, dC.PARTIDS(2) "(unknown)", has no VCO data of its own: it uses VCO A, as at start-up
             .LmNormIcpBase = Val(My.Resources.LmNormIcpBase)
             .LmNormIcpSlope = Val(My.Resources.LmNormIcpSlope)
             .LmNormIntBase = Val(My.Resources.LmNormIntBase)
@@ -523,7 +524,7 @@ Public Module settings      'Parameters that define the settings for the synthes
 
         'These properties were too complex to deal with during serialization as simple loop settings.
         Public VCOparams As oscSettings                  'DC1970 Generic VCO settings
-        Public VCOparamsA(2) As oscSettings              'Array of VCO/resonator models; A = OBDEREN1255-x (10M), B = OBDEREN6946(600MHz), C = OBDEREN6946-x (300 MHz)
+        Public VCOparamsA(2) As oscSettings              'Array of VCO/resonator models; A = OBDEREN1255-x (10M), B = OBDEREN6946(600MHz), C = the unknown part (a copy of A)
         Public REFparams As oscSettings                  'Reference Oscillator settings
 
         'Properties that depend on other properties.  (Readonly? To prevent setting)

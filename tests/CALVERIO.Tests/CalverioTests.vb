@@ -149,6 +149,10 @@ Public Class CalverioTests
         s.B = 3
         Assert.Equal({25D, 1000D, 400D, 100D, 200D, 400D, 0.78125D, 0D}, {s.CalcFpfdMHz, s.CalcFvcoMHz, s.CalcFpdivMHz, s.CalcFoutMHz(0), s.CalcFoutMHz(1), s.CalcFoutMHz(2), s.CalcFoutMHz(3), s.CalcFoutMHz(4)})
         Assert.Equal({25 / 24, 0}, {s.CalcFcalMHz, s.Mcount(4)})
+        Dim partZero = {s.CalcKvcoMHzV, s.CalcVCOLm}
+        s.PartIndex = 2
+        Assert.Equal(partZero, {s.CalcKvcoMHzV, s.CalcVCOLm})
+        s.PartIndex = 0
         Assert.True(s.MpoweredDown(4))
         s.MpoweredDown(4) = False
         s.MpoweredDown(3) = True
